@@ -37,13 +37,13 @@ Public NotInheritable Class ArabicConsole
             AddHandler Screen.Shown, Sub() Opened.Set()
             ' The window's message loop runs on its own thread, so WriteLine returns without
             ' blocking the caller.
-            Dim T As New Threading.Thread(AddressOf CreatWindow)
+            Dim T As New Threading.Thread(AddressOf CreateWindow)
             T.Start()
             Opened.WaitOne()
         End If
     End Sub
 
-    Private Shared Sub CreatWindow()
+    Private Shared Sub CreateWindow()
         System.Windows.Forms.Application.Run(Screen)
     End Sub
 
